@@ -412,7 +412,7 @@ Partial Class DevForm
         Me.WAVE_SHAPE.Cursor = System.Windows.Forms.Cursors.Default
         Me.WAVE_SHAPE.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.WAVE_SHAPE.ForeColor = System.Drawing.SystemColors.WindowText
-        Me.WAVE_SHAPE.Items.AddRange(New Object() {"Sin", "Rectangle", "Square"})
+        Me.WAVE_SHAPE.Items.AddRange(New Object() {"Sin", "Triangle", "Square"})
         Me.WAVE_SHAPE.Location = New System.Drawing.Point(100, 24)
         Me.WAVE_SHAPE.Name = "WAVE_SHAPE"
         Me.WAVE_SHAPE.RightToLeft = System.Windows.Forms.RightToLeft.No
