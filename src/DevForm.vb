@@ -33,10 +33,10 @@ Public Class DevForm
         '                  : ERR_USBK_USBREAD  リードエラー
         '                  : ERR_USBK_USBSEND  コマンド送信エラー
         '********************************************************************
-        Dim Cycle As Integer
+        Dim Cycle As Double
         Dim ErrorCode As Short
 		If IsNumeric(ExtClock.Text) = True Then
-			Cycle = CInt(ExtClock.Text)
+			Cycle = CDbl(ExtClock.Text)
 			If (Cycle < 1000) Or (Cycle > 500000000) Then
 				MsgBox("Cycle is outside the range.")
 				Exit Sub
@@ -174,6 +174,7 @@ error2:
 	End Sub
 	
     Private Sub DacStart_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DacStart.Click
+		Dim ErrorCode As Short
 		Dim num As Integer
 		Dim data(4095) As Double
 		Dim DA_data(4095) As Short
@@ -199,13 +200,13 @@ error2:
 		End If 
 		
 		If SelIntClk.Checked = True Then
-			If IsNumeric(IntClock.Text) = False Then
+			If IsNumeric(IntClock.Text) = False Or Len(IntClock.Text) > 9 Then
 				MsgBox("IntClock設定に誤りがあります")
 				Exit Sub
 			End If 
 		End If 
 		' The range 1 to 4096 matches the size of data and DA_data.
-		If CInt(DATA_LENG.Text) < 1 Or CInt(DATA_LENG.Text) > 4096 Then
+		If CDbl(DATA_LENG.Text) < 1 Or CDbl(DATA_LENG.Text) > 4096 Then
 			MsgBox("DataLength設定に誤りがあります")
 			Exit Sub
 		End If
@@ -216,20 +217,29 @@ error2:
         For num = 0 To CInt(DATA_LENG.Text) - 1
             ' Same scaling as DacConvert, so a 2.5 V peak gives 8192 and is clamped to 8191 below.
             data(num) = data(num) / 2.5 * 8192.0#
-            DA_data(num) = CShort(data(num))
-            If DA_data(num) >= 8191 Then
+            If data(num) >= 8191 Then
                 DA_data(num) = 8191
-            ElseIf DA_data(num) <= -8192 Then
+            ElseIf data(num) <= -8192 Then
                 DA_data(num) = -8192
+            Else
+                DA_data(num) = CShort(data(num))
             End If
         Next
 		' The buffer is passed by its first element and is loaded before Da_Start.
-		Call TUSBK01DA_Data_Set(DevId, DA_data(0), CShort(DATA_LENG.Text))
+		ErrorCode = TUSBK01DA_Data_Set(DevId, DA_data(0), CShort(DATA_LENG.Text))
+		If ErrorCode <> 0 Then
+			Call TUSBK01DA_ErrorDisp(ErrorCode)
+			Exit Sub
+		End If 
 		' With the external clock selected, 0 is passed in place of an internal clock value.
 		If SelExtClock.Checked = True Then
-			Call TUSBK01DA_Da_Start(DevId, 0, CShort(DATA_LENG.Text))
+			ErrorCode = TUSBK01DA_Da_Start(DevId, 0, CShort(DATA_LENG.Text))
 		Else 
-			Call TUSBK01DA_Da_Start(DevId, CInt(IntClock.Text), CShort(DATA_LENG.Text))
+			ErrorCode = TUSBK01DA_Da_Start(DevId, CInt(IntClock.Text), CShort(DATA_LENG.Text))
+		End If 
+		If ErrorCode <> 0 Then
+			Call TUSBK01DA_ErrorDisp(ErrorCode)
+			Exit Sub
 		End If 
 		EnableDisableCont(255)
 	End Sub
@@ -324,7 +334,7 @@ error2:
 	
 	Private Sub IntClock_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles IntClock.TextChanged
 		If IsNumeric(IntClock.Text) = True Then
-			If Len(IntClock.Text) < 11 Then
+			If Len(IntClock.Text) < 10 Then
 				IntClockDisp.Text = TUSBK01DA_IntClk(CInt(IntClock.Text)).ToString("N0")
 			Else 
 				IntClockDisp.Text = ""

@@ -91,6 +91,7 @@ Public Class DevFormTests
     <Theory>
     <InlineData("999", "Cycle is outside the range.")>
     <InlineData("500000001", "Cycle is outside the range.")>
+    <InlineData("9999999999", "Cycle is outside the range.")>
     <InlineData("x", "An input value is invalid.")>
     Public Sub ClockOutRejectsABadPeriod(ByVal period As String, ByVal message As String)
         Open()
@@ -111,6 +112,9 @@ Public Class DevFormTests
         Panel.ExtClock.Text = "1000000000"
         Panel.IntClock.Text = "x"
         Assert.Equal("", Panel.ExtClockDisp.Text)
+        Assert.Equal("", Panel.IntClockDisp.Text)
+
+        Panel.IntClock.Text = "9999999999"
         Assert.Equal("", Panel.IntClockDisp.Text)
     End Sub
 
@@ -148,11 +152,12 @@ Public Class DevFormTests
     End Sub
 
     <Theory>
-    <InlineData(0, "0 5793 8191 5793 0 -5793 -8192 -5793")>
-    <InlineData(1, "0 4096 8191 4096 0 -4096 -8192 -4096")>
-    <InlineData(2, "8191 8191 8191 8191 -8192 -8192 -8192 -8192")>
-    Public Sub StartLoadsOnePeriodOfTheShapeAndLocksTheSettings(ByVal shape As Integer, ByVal samples As String)
+    <InlineData(0, "5", "0 5793 8191 5793 0 -5793 -8192 -5793")>
+    <InlineData(1, "5", "0 4096 8191 4096 0 -4096 -8192 -4096")>
+    <InlineData(2, "100", "8191 8191 8191 8191 -8192 -8192 -8192 -8192")>
+    Public Sub StartLoadsOnePeriodOfTheShapeAndLocksTheSettings(ByVal shape As Integer, ByVal amplitude As String, ByVal samples As String)
         Open()
+        Panel.AMPL.Text = amplitude
         StartWave(shape)
 
         Assert.Equal({"Data_Set 0 8 " & samples, "Da_Start 0 100000 8"}, Told())
@@ -173,10 +178,12 @@ Public Class DevFormTests
     <Theory>
     <InlineData("DATA_LENG", "0", "DataLength設定に誤りがあります")>
     <InlineData("DATA_LENG", "4097", "DataLength設定に誤りがあります")>
+    <InlineData("DATA_LENG", "9999999999", "DataLength設定に誤りがあります")>
     <InlineData("DATA_LENG", "x", "DataLength設定に誤りがあります")>
     <InlineData("AMPL", "x", "Amplitude設定に誤りがあります")>
     <InlineData("OFFSET", "x", "Offset設定に誤りがあります")>
     <InlineData("IntClock", "x", "IntClock設定に誤りがあります")>
+    <InlineData("IntClock", "9999999999", "IntClock設定に誤りがあります")>
     Public Sub StartRejectsABadEntry(ByVal box As String, ByVal text As String, ByVal message As String)
         Open()
         Panel.Controls.Find(box, True)(0).Text = text
@@ -184,6 +191,16 @@ Public Class DevFormTests
         Assert.Equal(message, Answer(Sub() Panel.DacStart.PerformClick()))
         Assert.Empty(Told())
         Assert.True(Panel.DacStart.Enabled)
+    End Sub
+
+    <Fact>
+    Public Sub StartShowsTheUnitsErrorAndStaysStopped()
+        Open()
+        Attach("9")
+
+        Assert.Equal(NoUnit, Answer(Sub() StartWave(0)))
+        Assert.True(Panel.DacStart.Enabled)
+        Assert.False(Panel.DacStop.Enabled)
     End Sub
 
     <Theory>
