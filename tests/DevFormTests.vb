@@ -1,6 +1,6 @@
 Imports Xunit
 
-' Jobs 4 to 12: a panel on unit 0, opened as MainForm.OpenPanel opens it.
+' A panel on unit 0, opened as MainForm.OpenPanel opens it.
 Public Class DevFormTests
     Implements IDisposable
 

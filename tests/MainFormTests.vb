@@ -1,7 +1,7 @@
 Imports System.Windows.Forms
 Imports Xunit
 
-' Jobs 1 to 3: the main window with units 0 and 3 attached.
+' The main window with units 0 and 3 attached.
 Public Class MainFormTests
     Implements IDisposable
 
