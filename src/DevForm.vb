@@ -350,13 +350,13 @@ error2:
 			Case 0 'ＩＮＰＵＴ設定
 				IOStatus(0) = CByte(IOSEL1.SelectedIndex)
 				Call SetDir(0)
-			Case 1 'HIGHＯＵＴＰＵＴ設定
+			Case 1 'LOWＯＵＴＰＵＴ設定
 				IOStatus(0) = CByte(IOSEL1.SelectedIndex)
 				' The level is written before the direction, so the line starts at the chosen
 				' level once it becomes an output.
 				Call SetDio(0)
 				Call SetDir(0)
-			Case 2 'LOWＯＵＴＰＵＴ設定
+			Case 2 'HIGHＯＵＴＰＵＴ設定
 				IOStatus(0) = CByte(IOSEL1.SelectedIndex)
 				Call SetDio(0)
 				Call SetDir(0)
@@ -369,11 +369,11 @@ error2:
 			Case 0 'ＩＮＰＵＴ設定
 				IOStatus(1) = CByte(IOSEL2.SelectedIndex)
 				Call SetDir(1)
-			Case 1 'HIGHＯＵＴＰＵＴ設定
+			Case 1 'LOWＯＵＴＰＵＴ設定
 				IOStatus(1) = CByte(IOSEL2.SelectedIndex)
 				Call SetDio(1)
 				Call SetDir(1)
-			Case 2 'LOWＯＵＴＰＵＴ設定
+			Case 2 'HIGHＯＵＴＰＵＴ設定
 				IOStatus(1) = CByte(IOSEL2.SelectedIndex)
 				Call SetDio(1)
 				Call SetDir(1)
