@@ -94,7 +94,7 @@ error2:
     Private Function ModF(ByVal x As Double, ByRef i As Double) As Double
         '   Modf
         Dim j As Integer
-        Dim y As New Double
+        Dim y As Double
         y = Math.Abs(x)
         j = CInt(y)
         y -= j
@@ -304,7 +304,6 @@ error2:
 	
 	Public Sub SetId(ByVal Id As Short)
 		Dim ErrorCode As Short
-		Dim DIO_Buff(2) As Byte
 		DevId = Id
 		Me.Text = "ID = " & CStr(DevId) & "  Panel"
 		ErrorCode = TUSBK01DA_DIO_Status(DevId, IOStatus(0))

@@ -11,8 +11,8 @@ Module TUSBKDA
     Declare Function TUSBK01DA_Chk Lib "TUSBKDA.DLL" (ByVal Id As Short) As Short
     Declare Function TUSBK01DA_DacOut Lib "TUSBKDA.DLL" (ByVal Id As Short, ByVal data As Short) As Short
     ''' <summary>
-    ''' These take only a clock value and no device Id, and return a Double rather than an error
-    ''' code.
+    ''' This and TUSBK01DA_ExtTimer take only a clock value and no device Id, and return a Double
+    ''' rather than an error code.
     ''' </summary>
     Declare Function TUSBK01DA_IntClk Lib "TUSBKDA.DLL" (ByVal clk As Integer) As Double
     Declare Function TUSBK01DA_Da_Start Lib "TUSBKDA.DLL" (ByVal Id As Short, ByVal clk As Integer, ByVal dLen As Short) As Short
@@ -33,9 +33,7 @@ Module TUSBKDA
 '    エラーメッセージ表示
 '      引数：ErrCode-エラーコード
 '-------------------------------------------------------------------------------
-    Public Function TUSBK01DA_ErrorDisp(ByVal ErrCode As Short)
-        ' Declared without a return type and never assigned, so it returns Nothing; callers get
-        ' only the message box.
+    Public Sub TUSBK01DA_ErrorDisp(ByVal ErrCode As Short)
         Dim Msg As String
 
         Select Case ErrCode
@@ -49,5 +47,5 @@ Module TUSBKDA
         End Select
         ' MsgBox is modal and blocks the caller until it is dismissed.
         MsgBox(Msg)
-    End Function
+    End Sub
 End Module
