@@ -28,7 +28,7 @@ Partial Class MainForm
         Me.EndBtn.Size = New System.Drawing.Size(120, 40)
         Me.EndBtn.TabIndex = 0
         Me.EndBtn.Text = "終了"
-        Me.Timer1.Enabled = True
+        Me.Timer1.Enabled = False
         Me.Timer1.SynchronizingObject = Me
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 12)
         Me.ClientSize = New System.Drawing.Size(304, 94)
